@@ -51,6 +51,8 @@ Partial Class Form1
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
         Me.ResponseXml = New System.Windows.Forms.TextBox()
         Me.ShowDurationCheckBox = New System.Windows.Forms.CheckBox()
+        Me.TestServiceWithObject = New System.Windows.Forms.Button()
+        Me.TestObjectGraphButton = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
@@ -137,6 +139,7 @@ Partial Class Form1
         '
         'GroupBox2
         '
+        Me.GroupBox2.Controls.Add(Me.TestServiceWithObject)
         Me.GroupBox2.Controls.Add(Me.ShowDurationCheckBox)
         Me.GroupBox2.Controls.Add(Me.Label4)
         Me.GroupBox2.Controls.Add(Me.TestServiceXmlButton)
@@ -334,6 +337,7 @@ Partial Class Form1
         Me.SplitContainer1.Panel2.Controls.Add(Me.btnExit)
         Me.SplitContainer1.Panel2.Controls.Add(Me.responseSizeLabel)
         Me.SplitContainer1.Panel2.Controls.Add(Me.ShowFileButton)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.TestObjectGraphButton)
         Me.SplitContainer1.Size = New System.Drawing.Size(554, 801)
         Me.SplitContainer1.SplitterDistance = 227
         Me.SplitContainer1.TabIndex = 0
@@ -361,6 +365,27 @@ Partial Class Form1
         Me.ShowDurationCheckBox.TabIndex = 4
         Me.ShowDurationCheckBox.Text = "Show Duration"
         Me.ShowDurationCheckBox.UseVisualStyleBackColor = True
+        '
+        'TestServiceWithObject
+        '
+        Me.TestServiceWithObject.BackColor = System.Drawing.Color.Silver
+        Me.TestServiceWithObject.Location = New System.Drawing.Point(67, 48)
+        Me.TestServiceWithObject.Name = "TestServiceWithObject"
+        Me.TestServiceWithObject.Size = New System.Drawing.Size(84, 23)
+        Me.TestServiceWithObject.TabIndex = 5
+        Me.TestServiceWithObject.Text = "Test (Typed)"
+        Me.TestServiceWithObject.UseVisualStyleBackColor = False
+        '
+        'TestObjectGraphButton
+        '
+        Me.TestObjectGraphButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TestObjectGraphButton.BackColor = System.Drawing.Color.Silver
+        Me.TestObjectGraphButton.Location = New System.Drawing.Point(102, 535)
+        Me.TestObjectGraphButton.Name = "TestObjectGraphButton"
+        Me.TestObjectGraphButton.Size = New System.Drawing.Size(84, 23)
+        Me.TestObjectGraphButton.TabIndex = 4
+        Me.TestObjectGraphButton.Text = "Object Graph"
+        Me.TestObjectGraphButton.UseVisualStyleBackColor = False
         '
         'Form1
         '
@@ -412,5 +437,7 @@ Partial Class Form1
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents ResponseXml As System.Windows.Forms.TextBox
     Friend WithEvents ShowDurationCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents TestServiceWithObject As System.Windows.Forms.Button
+    Friend WithEvents TestObjectGraphButton As System.Windows.Forms.Button
 
 End Class

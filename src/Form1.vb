@@ -30,7 +30,7 @@ Public Class Form1
         Next
 
         ' convert to byte array
-        Dim buffer As Byte() = Text.Encoding.UTF8.GetBytes(strPostData.ToString())
+        Dim buffer As Byte() = System.Text.Encoding.UTF8.GetBytes(strPostData.ToString())
 
         ' set the content type
         request.ContentType = "application/x-www-form-urlencoded"
@@ -226,7 +226,7 @@ Public Class Form1
     ''' This sends the deserialized object rather than a string. The typed response is serialized
     ''' back to XML for display.
     ''' </summary>
-    Private Sub TestServiceWithObject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TestServiceWithObject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestServiceWithObject.Click
         Try
             ' Choose the xml file
             Using openDialog As New OpenFileDialog()
@@ -289,7 +289,7 @@ Public Class Form1
     ''' This round-trips the file through UCCB2B.Document. The display and the saved file show what
     ''' the serializer emits, not the original file.
     ''' </summary>
-    Private Sub TestObjectGraphButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TestObjectGraphButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestObjectGraphButton.Click
 
         Using openDialog As New OpenFileDialog()
             openDialog.Filter = "Xml|*.xml"
@@ -518,7 +518,7 @@ Public Class Form1
         Me.ExtractAndDisplayFileFromResponse()
     End Sub
 
-    Private Sub ResponseXml_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResponseXml_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResponseXml.TextChanged
         ' Length counts the characters of the formatted text, not the bytes received.
         Me.responseSizeLabel.Text = Me.ResponseXml.Text.Length
     End Sub
