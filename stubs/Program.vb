@@ -107,6 +107,7 @@ Module Program
                     Fault(context, "Unknown operation " & operation.LocalName & ".")
                     Return
             End Select
+            ' GetFilingXml and GetFilingXmlById answer as text what GetFiling and GetFilingById answer as objects.
             If operation.LocalName.StartsWith("GetFilingXml") Then result = ToXml(result)
         End If
 

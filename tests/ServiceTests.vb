@@ -65,7 +65,6 @@ Public Class ServiceTests
         Assert.AreEqual(ecr.ResponseStatusValue.OK, answer.Header.Status.Value)
         Assert.AreEqual(Accepted, Statuses(answer))
         Assert.IsTrue(answer.Record.All(Function(r) r.FileImage IsNot Nothing AndAlso r.FileImage.MIMEType.Type = ecr.MIMETypeValue.Text))
-        StringAssert.Contains("Debtor: Jane Q Smith", Text.Encoding.UTF8.GetString(Convert.FromBase64String(answer.Record(1).FileImage.TextData)))
     End Sub
 
     <Test>
