@@ -119,11 +119,23 @@ Public Class Form1
             Dim sr As UCCB2B.ResponseRecord = msg.Records(0)
             If Not sr.FileImage Is Nothing Then
                 Dim filePath As String = ExtractFile(sr.FileImage)
-                ' A bare file path opens in whatever application is registered for its extension.
-                Diagnostics.Process.Start(filePath)
+                OpenFile(filePath)
             End If
             sr = Nothing
 
+        End If
+    End Sub
+    ''' <summary>
+    ''' Opens a file in the application registered for its type. Mono on Linux does not hand a bare
+    ''' document path to the desktop's opener, so there the path goes to xdg-open, in double quotes
+    ''' so that Mono's argument splitting keeps spaces and backslashes.
+    ''' </summary>
+    Private Shared Sub OpenFile(ByVal filePath As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Diagnostics.Process.Start("xdg-open", """" & filePath & """")
+        Else
+            ' A bare file path opens in whatever application is registered for its extension.
+            Diagnostics.Process.Start(filePath)
         End If
     End Sub
     Private Sub TestHandlerButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestHandlerButton.Click
@@ -307,7 +319,7 @@ Public Class Form1
                 ' send this file to the saved file
                 Dim newFile As String = "c:\output.xml"
                 doc.WriteXmlToFile(newFile)
-                Diagnostics.Process.Start(newFile)
+                OpenFile(newFile)
 
             End If
 
