@@ -60,8 +60,8 @@ Public Class Form1
 
     ''' <summary>
     ''' The decoded bytes always go to one fixed temp name, "ucc" plus the extension, so each
-    ''' extraction overwrites the previous file of the same type. The path is returned whether or
-    ''' not the write succeeded.
+    ''' extraction overwrites the previous file of the same type. Nothing is returned when the write
+    ''' fails, so that no earlier file is opened in its place.
     ''' </summary>
     Function ExtractFile(ByVal image As UCCB2B.FileImage)
 
@@ -102,6 +102,7 @@ Public Class Form1
 
         Catch exp As System.IO.IOException
             MessageBox.Show(exp.Message)
+            Return Nothing
         End Try
         Return filename
 
@@ -119,7 +120,7 @@ Public Class Form1
             Dim sr As UCCB2B.ResponseRecord = msg.Records(0)
             If Not sr.FileImage Is Nothing Then
                 Dim filePath As String = ExtractFile(sr.FileImage)
-                OpenFile(filePath)
+                If filePath IsNot Nothing Then OpenFile(filePath)
             End If
             sr = Nothing
 
