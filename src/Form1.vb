@@ -430,7 +430,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub GetFilingByIdServiceButton_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetFilingByIdServiceButton.Click
+    Private Sub GetFilingByIdServiceButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetFilingByIdServiceButton.Click
         '
         ' Gets the filing based on the docreceiptID
         '
