@@ -8,7 +8,7 @@ Imports ecr = UccBulkFilingServiceClient.BulkFilingService
 Imports b2b = UccBulkFilingServiceClient.UCCB2B
 
 ''' <summary>
-''' The jobs that talk to the filing service, against the stand-in in stubs/ that tests/run.sh starts.
+''' The calls that talk to the filing service, against the stand-in in stubs/ that tests/run.sh starts.
 ''' </summary>
 <TestFixture>
 Public Class ServiceTests
